@@ -79,7 +79,7 @@ Module ModMain
 
     Public g_vImp02 As String = g_vPathData & "\Spooling2\Import\"
     Public g_vOut02 As String = g_vPathData & "\Spooling2\Export\"
-    Public g_vFor02 As String = "ISO Cutting"
+    Public g_vFor02 As String = "ISO Cutter"
 
     Public g_vImp03 As String = g_vPathData & "\Spooling3\Import\"
     Public g_vOut03 As String = g_vPathData & "\Spooling3\Export\"
@@ -138,6 +138,7 @@ CaricaConfig:
                         Exit Do
                     End If
                 Loop
+                g_vInitHPGL = sOut
                 ' The folder is created after the key exists, so a fresh install gets both the
                 ' setting and the folder.
                 If Not Directory.Exists(g_vInitHPGL) Then
@@ -153,6 +154,7 @@ CaricaConfig:
                         Exit Do
                     End If
                 Loop
+                g_vInitISO = sOut
                 If Not Directory.Exists(g_vInitISO) Then
                     Directory.CreateDirectory(g_vInitISO)
                 End If
