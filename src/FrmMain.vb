@@ -414,17 +414,18 @@ Public Class FrmMain
         N0006.Enabled = True
         '********************************************************
 
-        fswMonitor1.Path = AddBackSlash(g_vImp01)
+        ' The watcher watches the path as given, so it gets the system's own separator.
+        fswMonitor1.Path = AddBackSlash(g_vImp01).Replace("\"c, Path.DirectorySeparatorChar)
         ' "*.*" passes every new file to IsFileOpen whatever its extension; the type used comes
         ' from g_vTipo1-3, not from the name.
         fswMonitor1.Filter = "*.*"
         fswMonitor1.EnableRaisingEvents = True
 
-        fswMonitor2.Path = AddBackSlash(g_vImp02)
+        fswMonitor2.Path = AddBackSlash(g_vImp02).Replace("\"c, Path.DirectorySeparatorChar)
         fswMonitor2.Filter = "*.*"
         fswMonitor2.EnableRaisingEvents = True
 
-        fswMonitor3.Path = AddBackSlash(g_vImp03)
+        fswMonitor3.Path = AddBackSlash(g_vImp03).Replace("\"c, Path.DirectorySeparatorChar)
         fswMonitor3.Filter = "*.*"
         fswMonitor3.EnableRaisingEvents = True
     End Sub
@@ -725,7 +726,7 @@ Public Class FrmMain
         Process.Start(AddBackSlash(Application.StartupPath) & "ChangeLog.txt")
     End Sub
 
-    Private Sub T0024_ButtonClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub T0024_ButtonClick(ByVal sender As Object, ByVal e As EventArgs) Handles T0024.Click, M0024.Click
         Process.Start("explorer.exe", g_vPathData & "\Docu")
     End Sub
 
@@ -761,6 +762,10 @@ Public Class FrmMain
     End Sub
 
     Private Sub N0008_Click(ByVal sender As Object, ByVal e As EventArgs) Handles N0008.Click
+        Me.Close()
+    End Sub
+
+    Private Sub M0013_Click(ByVal sender As Object, ByVal e As EventArgs) Handles M0013.Click
         Me.Close()
     End Sub
 
