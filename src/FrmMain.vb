@@ -414,18 +414,17 @@ Public Class FrmMain
         N0006.Enabled = True
         '********************************************************
 
-        ' The watcher watches the path as given, so it gets the system's own separator.
-        fswMonitor1.Path = AddBackSlash(g_vImp01).Replace("\"c, Path.DirectorySeparatorChar)
+        fswMonitor1.Path = SystemPath(AddBackSlash(g_vImp01))
         ' "*.*" passes every new file to IsFileOpen whatever its extension; the type used comes
         ' from g_vTipo1-3, not from the name.
         fswMonitor1.Filter = "*.*"
         fswMonitor1.EnableRaisingEvents = True
 
-        fswMonitor2.Path = AddBackSlash(g_vImp02).Replace("\"c, Path.DirectorySeparatorChar)
+        fswMonitor2.Path = SystemPath(AddBackSlash(g_vImp02))
         fswMonitor2.Filter = "*.*"
         fswMonitor2.EnableRaisingEvents = True
 
-        fswMonitor3.Path = AddBackSlash(g_vImp03).Replace("\"c, Path.DirectorySeparatorChar)
+        fswMonitor3.Path = SystemPath(AddBackSlash(g_vImp03))
         fswMonitor3.Filter = "*.*"
         fswMonitor3.EnableRaisingEvents = True
     End Sub
@@ -630,75 +629,75 @@ Public Class FrmMain
 
     Private Sub M0019in_Click(ByVal sender As Object, ByVal e As EventArgs) Handles M0019in.Click
         ' Explorer opens the configured folder; LoadStruttura created it at startup.
-        Process.Start("explorer.exe", g_vImp01)
+        Process.Start("explorer.exe", SystemPath(g_vImp01))
     End Sub
 
     Private Sub M0019out_Click(ByVal sender As Object, ByVal e As EventArgs) Handles M0019out.Click
-        Process.Start("explorer.exe", g_vOut01)
+        Process.Start("explorer.exe", SystemPath(g_vOut01))
     End Sub
 
     Private Sub M0020in_Click(ByVal sender As Object, ByVal e As EventArgs) Handles M0020in.Click
-        Process.Start("explorer.exe", g_vImp02)
+        Process.Start("explorer.exe", SystemPath(g_vImp02))
     End Sub
 
     Private Sub M0020out_Click(ByVal sender As Object, ByVal e As EventArgs) Handles M0020out.Click
-        Process.Start("explorer.exe", g_vOut02)
+        Process.Start("explorer.exe", SystemPath(g_vOut02))
     End Sub
 
     Private Sub M0021in_Click(ByVal sender As Object, ByVal e As EventArgs) Handles M0021in.Click
-        Process.Start("explorer.exe", g_vImp03)
+        Process.Start("explorer.exe", SystemPath(g_vImp03))
     End Sub
 
     Private Sub M0021out_Click(ByVal sender As Object, ByVal e As EventArgs) Handles M0021out.Click
-        Process.Start("explorer.exe", g_vOut03)
+        Process.Start("explorer.exe", SystemPath(g_vOut03))
     End Sub
 
     Private Sub T0019in_Click(ByVal sender As Object, ByVal e As EventArgs) Handles T0019in.Click
-        Process.Start("explorer.exe", g_vImp01)
+        Process.Start("explorer.exe", SystemPath(g_vImp01))
     End Sub
 
     Private Sub T0020in_Click(ByVal sender As Object, ByVal e As EventArgs) Handles T0020in.Click
-        Process.Start("explorer.exe", g_vImp02)
+        Process.Start("explorer.exe", SystemPath(g_vImp02))
     End Sub
 
     Private Sub T0021in_Click(ByVal sender As Object, ByVal e As EventArgs) Handles T0021in.Click
-        Process.Start("explorer.exe", g_vImp03)
+        Process.Start("explorer.exe", SystemPath(g_vImp03))
     End Sub
 
     Private Sub T0019out_Click(ByVal sender As Object, ByVal e As EventArgs) Handles T0019out.Click
-        Process.Start("explorer.exe", g_vOut01)
+        Process.Start("explorer.exe", SystemPath(g_vOut01))
     End Sub
 
     Private Sub T0020out_Click(ByVal sender As Object, ByVal e As EventArgs) Handles T0020out.Click
-        Process.Start("explorer.exe", g_vOut02)
+        Process.Start("explorer.exe", SystemPath(g_vOut02))
     End Sub
 
     Private Sub T0021out_Click(ByVal sender As Object, ByVal e As EventArgs) Handles T0021out.Click
-        Process.Start("explorer.exe", g_vOut03)
+        Process.Start("explorer.exe", SystemPath(g_vOut03))
     End Sub
 
     Private Sub N0002in_Click(ByVal sender As Object, ByVal e As EventArgs) Handles N0002in.Click
-        Process.Start("explorer.exe", g_vImp01)
+        Process.Start("explorer.exe", SystemPath(g_vImp01))
     End Sub
 
     Private Sub N0003in_Click(ByVal sender As Object, ByVal e As EventArgs) Handles N0003in.Click
-        Process.Start("explorer.exe", g_vImp02)
+        Process.Start("explorer.exe", SystemPath(g_vImp02))
     End Sub
 
     Private Sub N0004in_Click(ByVal sender As Object, ByVal e As EventArgs) Handles N0004in.Click
-        Process.Start("explorer.exe", g_vImp03)
+        Process.Start("explorer.exe", SystemPath(g_vImp03))
     End Sub
 
     Private Sub N0002out_Click(ByVal sender As Object, ByVal e As EventArgs) Handles N0002out.Click
-        Process.Start("explorer.exe", g_vOut01)
+        Process.Start("explorer.exe", SystemPath(g_vOut01))
     End Sub
 
     Private Sub N0003out_Click(ByVal sender As Object, ByVal e As EventArgs) Handles N0003out.Click
-        Process.Start("explorer.exe", g_vOut02)
+        Process.Start("explorer.exe", SystemPath(g_vOut02))
     End Sub
 
     Private Sub N0004out_Click(ByVal sender As Object, ByVal e As EventArgs) Handles N0004out.Click
-        Process.Start("explorer.exe", g_vOut03)
+        Process.Start("explorer.exe", SystemPath(g_vOut03))
     End Sub
 
     Private Sub M0023_Click(ByVal sender As Object, ByVal e As EventArgs) Handles M0023.Click
@@ -727,7 +726,7 @@ Public Class FrmMain
     End Sub
 
     Private Sub T0024_ButtonClick(ByVal sender As Object, ByVal e As EventArgs) Handles T0024.Click, M0024.Click
-        Process.Start("explorer.exe", g_vPathData & "\Docu")
+        Process.Start("explorer.exe", SystemPath(g_vPathData & "\Docu"))
     End Sub
 
     Private Sub M0026_Click(ByVal sender As Object, ByVal e As EventArgs) Handles M0026.Click

@@ -262,7 +262,7 @@ Public Class FrmOpzione
         Try
             Dim startInfo As New ProcessStartInfo
             startInfo.FileName = "notepad.exe"
-            startInfo.Arguments = g_vLanguage
+            startInfo.Arguments = SystemPath(g_vLanguage)
             Process.Start(startInfo)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, ex.InnerException)

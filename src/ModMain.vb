@@ -95,6 +95,14 @@ Module ModMain
         Return IIf(Right(sPath, 1) = "\", sPath, sPath & "\")
     End Function
 
+    ''' <summary>
+    ''' The path with the system's own separator. Under Mono a file watcher and a started program take
+    ''' the path as it is, and there a backslash is no separator.
+    ''' </summary>
+    Public Function SystemPath(sPath As String) As String
+        Return sPath.Replace("\"c, Path.DirectorySeparatorChar)
+    End Function
+
 #End Region
 
 #Region "Metodi Pubblici."
