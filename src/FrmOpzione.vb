@@ -442,6 +442,16 @@ Public Class FrmOpzione
         sValueBool = True
     End Sub
 
+    Private Sub TxtAppFacebook_TextChanged(sender As Object, e As EventArgs) Handles txtAppFacebook.TextChanged
+        BtnSaveAndExit.Enabled = True
+        sValueBool = True
+    End Sub
+
+    Private Sub TxtAppYoutube_TextChanged(sender As Object, e As EventArgs) Handles txtAppYoutube.TextChanged
+        BtnSaveAndExit.Enabled = True
+        sValueBool = True
+    End Sub
+
     Private Sub BtnSelectSplash_Click(sender As Object, e As EventArgs) Handles btnSelectSplash.Click
         Dim oDLG As New OpenFileDialog
         With oDLG

@@ -40,6 +40,24 @@ Public Class OptionsTests
     End Sub
 
     <Fact>
+    Public Sub Options_FacebookOrYoutubeEditAloneEnablesSaveAndIsSaved()
+        WriteConfig()
+        Dim main = ShowMain()
+
+        InOptions(main, Sub(f)
+                            f.txtAppFacebook.Text = "https://facebook.example/new"
+                            Assert.True(f.BtnSaveAndExit.Enabled)
+                            f.BtnSaveAndExit.PerformClick()
+                            f.txtAppYoutube.Text = "https://youtube.example/new"
+                            Assert.True(f.BtnSaveAndExit.Enabled)
+                            f.BtnSaveAndExit.PerformClick()
+                        End Sub)
+
+        Assert.Equal({"https://facebook.example/new", "https://youtube.example/new"}, {ConfigValue("Costumization", "AppFacebook"), ConfigValue("Costumization", "AppYoutube")})
+        Assert.Equal({"https://facebook.example/new", "https://youtube.example/new"}, {g_vAppFacebook, g_vAppYoutube})
+    End Sub
+
+    <Fact>
     Public Sub Options_ChangedLanguageIsSavedAndReloadsTheCaptions()
         Dim languages As String = Folder("lang") & Path.DirectorySeparatorChar
         Directory.CreateDirectory(languages)
