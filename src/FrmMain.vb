@@ -62,9 +62,12 @@ Public Class FrmMain
         If tipoEstensione.Contains("hp") Or tipoEstensione.Contains("plt") Then
             tipoFile = 0
         'Carica file ISO
-        ElseIf tipoEstensione.Contains(".iso") Or tipoEstensione.Contains(".gbr") Or tipoEstensione.Contains(".cut") Then
+        ElseIf tipoEstensione.Contains(".iso") Or tipoEstensione.Contains(".gbr") Or tipoEstensione.Contains(".cut") Or tipoEstensione.Contains(".nc") Then
             ' Type 3 is the same code OpenFiles passes for its ISO dialog.
             tipoFile = 3
+        'Carica file ASTM
+        ElseIf tipoEstensione.Contains(".astm") Then
+            tipoFile = 4
         End If
 
         'Caricamento File

@@ -23,7 +23,7 @@ Public Class ViewerTests
     End Function
 
     <Fact>
-    Public Sub RecentHpglAndIsoFiles_OpenAndExportAsHpgl()
+    Public Sub RecentHpglIsoAndAstmFiles_OpenAndExportAsHpgl()
         WriteConfig()
         Dim main = ShowMain()
 
@@ -32,6 +32,10 @@ Public Class ViewerTests
         Assert.Equal(SquareHpgl, Export(main))
 
         OpenRecent(main, "square.iso", "G00 X0 Y0" & vbLf & "G01 X10" & vbLf & "Y10" & vbLf & "X0 Y10" & vbLf)
+        Assert.Equal(SquareHpgl, Export(main))
+
+        OpenRecent(main, "square.astm", String.Join(vbLf, {"0", "SECTION", "2", "ENTITIES", "0", "LWPOLYLINE",
+            "10", "0", "20", "0", "10", "10", "20", "0", "10", "10", "20", "10", "10", "0", "20", "10", "0", "ENDSEC", "0", "EOF"}))
         Assert.Equal(SquareHpgl, Export(main))
     End Sub
 
