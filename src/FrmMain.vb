@@ -748,6 +748,11 @@ Public Class FrmMain
         Process.Start(g_vAppYoutube)
     End Sub
 
+    Private Sub N0001_Click(ByVal sender As Object, ByVal e As EventArgs) Handles N0001.Click
+        Me.ShowInTaskbar = True
+        Me.Show()
+    End Sub
+
     Private Sub N0005_Click(ByVal sender As Object, ByVal e As EventArgs) Handles N0005.Click
         WatchDogOn()
     End Sub

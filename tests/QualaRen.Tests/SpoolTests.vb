@@ -32,6 +32,23 @@ Public Class SpoolTests
     End Sub
 
     <Fact>
+    Public Sub Spooling_TrayBarHidesTheWindowAndTrayOpenShowsItAgain()
+        WriteConfig("Spooling/TrayBar=True")
+        Dim main = ShowMain()
+        main.M0017.PerformClick()
+        Assert.False(main.Visible)
+        Assert.False(main.ShowInTaskbar)
+
+        main.N0001.PerformClick()
+        Application.DoEvents()
+
+        Assert.True(main.Visible)
+        Assert.True(main.ShowInTaskbar)
+        Assert.True(main.M0018.Enabled)
+        Assert.True(main.fswMonitor1.EnableRaisingEvents)
+    End Sub
+
+    <Fact>
     Public Sub Spooling_KeepsTheSourceWhenDelFileIsOff()
         WriteConfig("Spooling/DelFile=False")
         Dim main = ShowMain()
