@@ -138,10 +138,11 @@ CaricaConfig:
                 ' *** Carica Percorsi DEFAULT ***
                 Do
                     ' After writing the default, the loop reads the key again, so on exit sOut
-                    ' holds what the file now contains rather than the in-memory default.
+                    ' holds what the file now contains rather than the in-memory default. A write
+                    ' that fails ends the loop with the in-memory default.
                     sOut = ModMain.IniRead(g_vConfigPath, g_vKeyGeneral, "InitHPG", "", False)
                     If sOut = vbNullString Then
-                        ModMain.IniWrite(g_vConfigPath, g_vKeyGeneral, "InitHPG", g_vInitHPGL, False)
+                        If Not ModMain.IniWrite(g_vConfigPath, g_vKeyGeneral, "InitHPG", g_vInitHPGL, False) Then sOut = g_vInitHPGL : Exit Do
                     Else
                         Exit Do
                     End If
@@ -157,7 +158,7 @@ CaricaConfig:
                 Do
                     sOut = ModMain.IniRead(g_vConfigPath, g_vKeyGeneral, "InitISO", "", False)
                     If sOut = vbNullString Then
-                        ModMain.IniWrite(g_vConfigPath, g_vKeyGeneral, "InitISO", g_vInitISO, False)
+                        If Not ModMain.IniWrite(g_vConfigPath, g_vKeyGeneral, "InitISO", g_vInitISO, False) Then sOut = g_vInitISO : Exit Do
                     Else
                         Exit Do
                     End If
@@ -172,7 +173,7 @@ CaricaConfig:
                 Do
                     sOut = ModMain.IniRead(g_vConfigPath, g_vKeySpooling, "TrayBar", "", False)
                     If sOut = vbNullString Then
-                        ModMain.IniWrite(g_vConfigPath, g_vKeySpooling, "TrayBar", g_vTrayBar, False)
+                        If Not ModMain.IniWrite(g_vConfigPath, g_vKeySpooling, "TrayBar", g_vTrayBar, False) Then sOut = g_vTrayBar : Exit Do
                     Else
                         Exit Do
                     End If
@@ -187,7 +188,7 @@ CaricaConfig:
                 Do
                     sOut = ModMain.IniRead(g_vConfigPath, g_vKeySpooling, "DelFile", "", False)
                     If sOut = vbNullString Then
-                        ModMain.IniWrite(g_vConfigPath, g_vKeySpooling, "DelFile", g_vDelFile, False)
+                        If Not ModMain.IniWrite(g_vConfigPath, g_vKeySpooling, "DelFile", g_vDelFile, False) Then sOut = g_vDelFile : Exit Do
                     Else
                         Exit Do
                     End If
@@ -198,7 +199,7 @@ CaricaConfig:
                 Do
                     sOut = ModMain.IniRead(g_vConfigPath, g_vKeySpooling, "Imp01", "", False)
                     If sOut = vbNullString Then
-                        ModMain.IniWrite(g_vConfigPath, g_vKeySpooling, "Imp01", g_vImp01, False)
+                        If Not ModMain.IniWrite(g_vConfigPath, g_vKeySpooling, "Imp01", g_vImp01, False) Then sOut = g_vImp01 : Exit Do
                     Else
                         Exit Do
                     End If
@@ -214,7 +215,7 @@ CaricaConfig:
                 Do
                     sOut = ModMain.IniRead(g_vConfigPath, g_vKeySpooling, "Out01", "", False)
                     If sOut = vbNullString Then
-                        ModMain.IniWrite(g_vConfigPath, g_vKeySpooling, "Out01", g_vOut01, False)
+                        If Not ModMain.IniWrite(g_vConfigPath, g_vKeySpooling, "Out01", g_vOut01, False) Then sOut = g_vOut01 : Exit Do
                     Else
                         Exit Do
                     End If
@@ -228,7 +229,7 @@ CaricaConfig:
                 Do
                     sOut = ModMain.IniRead(g_vConfigPath, g_vKeySpooling, "For01", "", False)
                     If sOut = vbNullString Then
-                        ModMain.IniWrite(g_vConfigPath, g_vKeySpooling, "For01", g_vFor01, False)
+                        If Not ModMain.IniWrite(g_vConfigPath, g_vKeySpooling, "For01", g_vFor01, False) Then sOut = g_vFor01 : Exit Do
                     Else
                         Exit Do
                     End If
@@ -253,7 +254,7 @@ CaricaConfig:
                 Do
                     sOut = ModMain.IniRead(g_vConfigPath, g_vKeySpooling, "Imp02", "", False)
                     If sOut = vbNullString Then
-                        ModMain.IniWrite(g_vConfigPath, g_vKeySpooling, "Imp02", g_vImp02, False)
+                        If Not ModMain.IniWrite(g_vConfigPath, g_vKeySpooling, "Imp02", g_vImp02, False) Then sOut = g_vImp02 : Exit Do
                     Else
                         Exit Do
                     End If
@@ -267,7 +268,7 @@ CaricaConfig:
                 Do
                     sOut = ModMain.IniRead(g_vConfigPath, g_vKeySpooling, "Out02", "", False)
                     If sOut = vbNullString Then
-                        ModMain.IniWrite(g_vConfigPath, g_vKeySpooling, "Out02", g_vOut02, False)
+                        If Not ModMain.IniWrite(g_vConfigPath, g_vKeySpooling, "Out02", g_vOut02, False) Then sOut = g_vOut02 : Exit Do
                     Else
                         Exit Do
                     End If
@@ -281,7 +282,7 @@ CaricaConfig:
                 Do
                     sOut = ModMain.IniRead(g_vConfigPath, g_vKeySpooling, "For02", "", False)
                     If sOut = vbNullString Then
-                        ModMain.IniWrite(g_vConfigPath, g_vKeySpooling, "For02", g_vFor02, False)
+                        If Not ModMain.IniWrite(g_vConfigPath, g_vKeySpooling, "For02", g_vFor02, False) Then sOut = g_vFor02 : Exit Do
                     Else
                         Exit Do
                     End If
@@ -304,7 +305,7 @@ CaricaConfig:
                 Do
                     sOut = ModMain.IniRead(g_vConfigPath, g_vKeySpooling, "Imp03", "", False)
                     If sOut = vbNullString Then
-                        ModMain.IniWrite(g_vConfigPath, g_vKeySpooling, "Imp03", g_vImp03, False)
+                        If Not ModMain.IniWrite(g_vConfigPath, g_vKeySpooling, "Imp03", g_vImp03, False) Then sOut = g_vImp03 : Exit Do
                     Else
                         Exit Do
                     End If
@@ -318,7 +319,7 @@ CaricaConfig:
                 Do
                     sOut = ModMain.IniRead(g_vConfigPath, g_vKeySpooling, "Out03", "", False)
                     If sOut = vbNullString Then
-                        ModMain.IniWrite(g_vConfigPath, g_vKeySpooling, "Out03", g_vOut03, False)
+                        If Not ModMain.IniWrite(g_vConfigPath, g_vKeySpooling, "Out03", g_vOut03, False) Then sOut = g_vOut03 : Exit Do
                     Else
                         Exit Do
                     End If
@@ -332,7 +333,7 @@ CaricaConfig:
                 Do
                     sOut = ModMain.IniRead(g_vConfigPath, g_vKeySpooling, "For03", "", False)
                     If sOut = vbNullString Then
-                        ModMain.IniWrite(g_vConfigPath, g_vKeySpooling, "For03", g_vFor03, False)
+                        If Not ModMain.IniWrite(g_vConfigPath, g_vKeySpooling, "For03", g_vFor03, False) Then sOut = g_vFor03 : Exit Do
                     Else
                         Exit Do
                     End If
@@ -357,7 +358,7 @@ CaricaConfig:
                 Do
                     sOut = ModMain.IniRead(g_vConfigPath, g_vKeyCostumization, "AppName", "", False)
                     If sOut = vbNullString Then
-                        ModMain.IniWrite(g_vConfigPath, g_vKeyCostumization, "AppName", g_vAppName, False)
+                        If Not ModMain.IniWrite(g_vConfigPath, g_vKeyCostumization, "AppName", g_vAppName, False) Then Exit Do
                     Else
                         g_vAppName = sOut
                         Exit Do
@@ -367,7 +368,7 @@ CaricaConfig:
                 Do
                     sOut = ModMain.IniRead(g_vConfigPath, g_vKeyCostumization, "AppVersion", "", False)
                     If sOut = vbNullString Then
-                        ModMain.IniWrite(g_vConfigPath, g_vKeyCostumization, "AppVersion", g_vAppVersion, False)
+                        If Not ModMain.IniWrite(g_vConfigPath, g_vKeyCostumization, "AppVersion", g_vAppVersion, False) Then Exit Do
                     Else
                         g_vAppVersion = sOut
                         Exit Do
@@ -377,7 +378,7 @@ CaricaConfig:
                 Do
                     sOut = ModMain.IniRead(g_vConfigPath, g_vKeyCostumization, "AppCopyright", "", False)
                     If sOut = vbNullString Then
-                        ModMain.IniWrite(g_vConfigPath, g_vKeyCostumization, "AppCopyright", g_vAppCopyright, False)
+                        If Not ModMain.IniWrite(g_vConfigPath, g_vKeyCostumization, "AppCopyright", g_vAppCopyright, False) Or g_vAppCopyright = vbNullString Then Exit Do
                     Else
                         g_vAppCopyright = sOut
                         Exit Do
@@ -412,7 +413,7 @@ CaricaConfig:
                 Do
                     sOut = ModMain.IniRead(g_vConfigPath, g_vKeyCostumization, "AppWeb", "", False)
                     If sOut = vbNullString Then
-                        ModMain.IniWrite(g_vConfigPath, g_vKeyCostumization, "AppWeb", g_vAppWeb, False)
+                        If Not ModMain.IniWrite(g_vConfigPath, g_vKeyCostumization, "AppWeb", g_vAppWeb, False) Then Exit Do
                     Else
                         g_vAppWeb = sOut
                         Exit Do
@@ -422,7 +423,7 @@ CaricaConfig:
                 Do
                     sOut = ModMain.IniRead(g_vConfigPath, g_vKeyCostumization, "AppMail", "", False)
                     If sOut = vbNullString Then
-                        ModMain.IniWrite(g_vConfigPath, g_vKeyCostumization, "AppMail", g_vAppMail, False)
+                        If Not ModMain.IniWrite(g_vConfigPath, g_vKeyCostumization, "AppMail", g_vAppMail, False) Then Exit Do
                     Else
                         g_vAppMail = sOut
                         Exit Do
@@ -432,7 +433,7 @@ CaricaConfig:
                 Do
                     sOut = ModMain.IniRead(g_vConfigPath, g_vKeyCostumization, "AppFacebook", "", False)
                     If sOut = vbNullString Then
-                        ModMain.IniWrite(g_vConfigPath, g_vKeyCostumization, "AppFacebook", g_vAppFacebook, False)
+                        If Not ModMain.IniWrite(g_vConfigPath, g_vKeyCostumization, "AppFacebook", g_vAppFacebook, False) Then Exit Do
                     Else
                         g_vAppFacebook = sOut
                         Exit Do
@@ -442,7 +443,7 @@ CaricaConfig:
                 Do
                     sOut = ModMain.IniRead(g_vConfigPath, g_vKeyCostumization, "AppYoutube", "", False)
                     If sOut = vbNullString Then
-                        ModMain.IniWrite(g_vConfigPath, g_vKeyCostumization, "AppYoutube", g_vAppYoutube, False)
+                        If Not ModMain.IniWrite(g_vConfigPath, g_vKeyCostumization, "AppYoutube", g_vAppYoutube, False) Then Exit Do
                     Else
                         g_vAppYoutube = sOut
                         Exit Do
@@ -453,10 +454,11 @@ CaricaConfig:
             Else
                 ' Writes every key with its built-in value, then jumps back to read them as if the
                 ' file had always existed. If ReadMe.txt is missing, Process.Start throws and the
-                ' reload is skipped by the Catch.
+                ' reload is skipped by the Catch. A file that could not be created is not read, and
+                ' the built-in values stay.
                 CreateNewConfig()
                 Process.Start(AddBackSlash(Application.StartupPath) & "ReadMe.txt")
-                GoTo CaricaConfig
+                If File.Exists(g_vConfigPath) Then GoTo CaricaConfig
             End If
         Catch ex As Exception
             ' The message box only reports the error. The globals that were not reached keep their

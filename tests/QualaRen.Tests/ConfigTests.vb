@@ -15,6 +15,19 @@ Public Class ConfigTests
     End Sub
 
     <Fact>
+    Public Sub EmptyKeyWithAnEmptyBuiltInValue_EndsTheLoadWithTheRestRead()
+        WriteConfig("Costumization/AppCopyright=")
+        g_vAppCopyright = ""
+
+        Dim load As New Threading.Thread(AddressOf LoadInitMain) With {.IsBackground = True}
+        load.Start()
+
+        Assert.True(load.Join(10000))
+        Assert.Equal("", g_vAppCopyright)
+        Assert.Equal("https://youtube.example", g_vAppYoutube)
+    End Sub
+
+    <Fact>
     Public Sub IniReadAndWrite_ReportMissingFilesKeysAndFailedWrites()
         Dim missing As String = Path.Combine(Root, "missing.conf")
         Assert.Equal("", IniRead(missing, "Generals", "Language"))

@@ -14,6 +14,7 @@ Public Class StartTests
         Assert.Equal("Close the program", main.T0013.ToolTipText)
         Assert.Equal("Open", main.N0001.Text)
         Assert.Equal(Folder("HPGL"), g_vInitHPGL)
+        Assert.Equal(Folder("ISO"), g_vInitISO)
         Assert.Equal(Folder("in2"), g_vImp02)
         Assert.Equal({0, 3, 4}, {g_vTipo1, g_vTipo2, g_vTipo3})
         Assert.True(Directory.Exists(Folder("out3")))
