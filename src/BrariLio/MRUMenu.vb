@@ -254,10 +254,10 @@ Public Class MRUMenu
             doc.AppendChild(root)
             Try
                 doc.Save(FileName)
-            Catch ex As System.Xml.XmlException
+            Catch ex As Exception
                 Dim xml_ex As New MruException
                 xml_ex.ErrorType = MruException.MruErrorType.NoSave
-                xml_ex.innerException = ex.Message & vbCr & ex.InnerException.ToString
+                xml_ex.innerException = ex.Message & vbCr & ex.InnerException?.ToString()
                 xml_ex.message = "Unable to save the MRU list to file"
                 RaiseEvent MruError(xml_ex)
             End Try
@@ -325,7 +325,9 @@ Public Class MRUMenu
             Dim n As Integer = _MruList.IndexOf(mItem) + 1
             name = n.ToString & "  " & mItem.Name
             ' The widest numbered label decides the dialog width.
-            w = _frm.CreateGraphics().MeasureString(name, _listbox.Font).Width
+            Using g As Graphics = _frm.CreateGraphics()
+                w = g.MeasureString(name, _listbox.Font).Width
+            End Using
             If w > maxWidth Then
                 maxWidth = w
             End If
@@ -350,6 +352,10 @@ Public Class MRUMenu
 
         ' Show form
         _frm.ShowDialog(_owner)
+        ' A closed modal form is not disposed by itself; the two reused buttons are taken off first.
+        _frm.Controls.Remove(_btnClear)
+        _frm.Controls.Remove(_btnOpen)
+        _frm.Dispose()
     End Sub
     ''' <summary>
     ''' Relative paths are taken from the parent of the application folder, because expansion
@@ -366,14 +372,16 @@ Public Class MRUMenu
             Dim f As String() = filePath.Split("\")
             Dim b As String() = pa.Split("\")
 
-            ' names are only equal so far if drives are equal (or both are UNC, share not compared)
+            ' names are only equal so far if drives are equal (or both are UNC, share not compared);
+            ' a path on another drive is kept whole
             If f(0) <> b(0) Then
-                Return p
+                Return filePath
             End If
 
-            ' find number of path segments to remove (path goes up to common path)
+            ' find number of path segments to remove (path goes up to common path, at most the
+            ' parent of the application folder, from which the path is taken)
             Dim iSame As Integer
-            For iSame = 1 To Math.Max(f.Length, b.Length) - 1
+            For iSame = 1 To Math.Min(f.Length, b.Length) - 2
                 If f(iSame) <> b(iSame) Then
                     Exit For
                 End If
@@ -388,7 +396,7 @@ Public Class MRUMenu
             p = p & String.Join("\", f, iSame, f.Length - iSame)
         Else
             ' Expand
-            p = IO.Path.GetFullPath(IO.Path.Combine(pa, "..\" & filePath))
+            p = IO.Path.GetFullPath(IO.Path.Combine(pa, "..", filePath))
         End If
 
         Return p

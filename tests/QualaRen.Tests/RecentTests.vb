@@ -32,6 +32,21 @@ Public Class RecentTests
     End Sub
 
     <Fact>
+    Public Sub RecentList_StoredRelativeKeepsAFileOnAnotherDrive()
+        ' The program's folder, split at backslashes, shares no drive with a path on this system.
+        Dim file As String = NewFile("a.plt")
+        Dim saved As New BrariLio.MRUMenu(New ToolStripMenuItem, New Form) With {.FileName = Folder("recent.xml"), .StoreRelativePaths = True}
+        saved.AddItem(file)
+        saved.Save()
+
+        Dim recent As New ToolStripMenuItem
+        Dim loaded As New BrariLio.MRUMenu(recent, New Form) With {.FileName = Folder("recent.xml"), .StoreRelativePaths = True}
+        loaded.Load()
+
+        Assert.Equal(file, recent.DropDownItems(0).Tag)
+    End Sub
+
+    <Fact>
     Public Sub Recent_MenuKeepsThreeAndTheFullListOpensTheChosenFile()
         WriteConfig()
         Dim main = ShowMain()
@@ -86,5 +101,14 @@ Public Class RecentTests
             Assert.Equal({"MRU Menu Error"}, Dialogs.Captions)
         Next
         Assert.Empty(XDocument.Load(RecentFile).Root.Elements())
+
+        ' A list that can't be written is reported at exit, and the window still closes.
+        Dim main = ShowMain()
+        main.mruList.FileName = Folder("locked.xml")
+        Directory.CreateDirectory(main.mruList.FileName)
+        Dialogs.Watch()
+        main.M0013.PerformClick()
+        Assert.Equal({"MRU Menu Error"}, Dialogs.Captions)
+        Assert.True(main.IsDisposed)
     End Sub
 End Class
