@@ -56,11 +56,14 @@ Public Class FrmMain
     End Sub
 
     Private Sub MruFileClicked(ByVal mruPath As String) Handles mruList.mruItemClick
-        Dim tipoEstensione As String = Path.GetExtension(mruPath)
+        Dim tipoEstensione As String = Path.GetExtension(mruPath).ToLower()
         Dim tipoFile As Integer = 0
         'carica file HPGL e HPGL2
         If tipoEstensione.Contains("hp") Or tipoEstensione.Contains("plt") Then
             tipoFile = 0
+        'Carica file STD
+        ElseIf tipoEstensione.Contains(".std") Then
+            tipoFile = 2
         'Carica file ISO
         ElseIf tipoEstensione.Contains(".iso") Or tipoEstensione.Contains(".gbr") Or tipoEstensione.Contains(".cut") Or tipoEstensione.Contains(".nc") Then
             ' Type 3 is the same code OpenFiles passes for its ISO dialog.
@@ -164,9 +167,8 @@ Public Class FrmMain
                     mruList.AddItem(ofdOpen.FileName)
                     Pic.Visible = False
 
-                    ' The name is appended to the current caption, so each open adds another part:
-                    ' "App - 1.0 - a.plt - b.plt".
-                    Me.Text = Me.Text & " - " & ofdOpen.FileName
+                    ' The name follows the base caption that LoadInitForm sets: "App - 1.0 - b.plt".
+                    Me.Text = g_vAppName & " - " & g_vAppVersion & " - " & ofdOpen.FileName
                 End If
             End If
 
@@ -223,8 +225,15 @@ Public Class FrmMain
 
     Private Sub TimerExportImage_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles TimerExportImage.Tick
         ' g_vImgPath is the only link between SaveFileImage and this tick; it holds the last path
-        ' chosen.
-        TakeScreenShot(view).Save(g_vImgPath, System.Drawing.Imaging.ImageFormat.Png)
+        ' chosen. The message follows the save, so it only tells of a file written.
+        Try
+            Using btmpImage As Bitmap = TakeScreenShot(view)
+                btmpImage.Save(g_vImgPath, System.Drawing.Imaging.ImageFormat.Png)
+            End Using
+            MsgBox(IniRead(g_vLanguage, g_vKeyLanguage, "S0010", "", False), CType(MsgBoxStyle.OkOnly + MsgBoxStyle.Information, MsgBoxStyle), Application.ProductName)
+        Catch ex As Exception
+            MsgBox(ex.Message, CType(MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, MsgBoxStyle), ex.InnerException)
+        End Try
     End Sub
 
     ''' <summary>
@@ -244,8 +253,6 @@ Public Class FrmMain
         TimerExportImage.Enabled = False
         M0009.Enabled = False
 
-        MsgBox(IniRead(g_vLanguage, g_vKeyLanguage, "S0010", "", False), CType(MsgBoxStyle.OkOnly + MsgBoxStyle.Information, MsgBoxStyle), Application.ProductName)
-
         Return btmpReturn
     End Function
 
@@ -258,7 +265,7 @@ Public Class FrmMain
         view.InterpretaTipo(1, 0.1)
         M0008.Enabled = False
 
-        Pic.Enabled = True
+        Pic.Visible = True
     End Sub
 
     ''' <summary>

@@ -31,8 +31,10 @@ Public Class ViewerTests
         Assert.False(main.Pic.Visible)
         Assert.Equal(SquareHpgl, Export(main))
 
-        OpenRecent(main, "square.iso", "G00 X0 Y0" & vbLf & "G01 X10" & vbLf & "Y10" & vbLf & "X0 Y10" & vbLf)
-        Assert.Equal(SquareHpgl, Export(main))
+        For Each name As String In {"square.iso", "SQUARE.ISO"}
+            OpenRecent(main, name, "G00 X0 Y0" & vbLf & "G01 X10" & vbLf & "Y10" & vbLf & "X0 Y10" & vbLf)
+            Assert.Equal(SquareHpgl, Export(main))
+        Next
 
         OpenRecent(main, "square.astm", String.Join(vbLf, {"0", "SECTION", "2", "ENTITIES", "0", "LWPOLYLINE",
             "10", "0", "20", "0", "10", "10", "20", "0", "10", "10", "20", "10", "10", "0", "20", "10", "0", "ENDSEC", "0", "EOF"}))
@@ -60,6 +62,14 @@ Public Class ViewerTests
             Assert.InRange(dark, 100, image.Width * image.Height \ 40)
         End Using
         Assert.Equal({Application.ProductName}, Dialogs.Captions)
+
+        ' A folder that can't be written: the error is shown instead of the success message.
+        Dialogs.Watch()
+        g_vImgPath = Path.Combine(Root, "missing", "square.png")
+        main.TimerExportImage.Enabled = True
+        Assert.True(PumpUntil(Function() Dialogs.Captions.Count > 0 AndAlso Not main.TimerExportImage.Enabled))
+        Assert.False(IO.File.Exists(g_vImgPath))
+        Assert.NotEqual({Application.ProductName}, Dialogs.Captions)
     End Sub
 
     <Fact>
