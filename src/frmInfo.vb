@@ -26,7 +26,7 @@ Public Class FrmInfo
 
         ' File.Exists is also false for a path that is unreadable or malformed, so the embedded
         ' image is shown instead. Image.FromFile keeps the logo file locked while the image is in
-        ' use.
+        ' use, so frmInfo_FormClosed lets it go.
         If System.IO.File.Exists(g_vAppLogo) = True Then
             Me.Pic.Image = System.Drawing.Image.FromFile(g_vAppLogo)
         Else
@@ -34,6 +34,12 @@ Public Class FrmInfo
         End If
 
 
+    End Sub
+
+    Private Sub frmInfo_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        ' Load sets the image again on the next opening.
+        Me.Pic.Image.Dispose()
+        Me.Pic.Image = Nothing
     End Sub
     ' FINE LOAD/CLOSE
     '*****************************************************************************************************************************
