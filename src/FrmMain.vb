@@ -42,7 +42,7 @@ Public Class FrmMain
     End Sub
 
     Private Sub LoadInitForm()
-        ' This is the base caption that OpenFiles extends with each opened file name.
+        ' This is the base caption that OpenFiles follows with the opened file name.
         Me.Text = g_vAppName & " - " & g_vAppVersion
 
         Me.StartPosition = FormStartPosition.CenterScreen
