@@ -29,7 +29,7 @@ Public Class FrmMain
             If Not System.IO.Directory.Exists(g_vImp03) Then Directory.CreateDirectory(g_vImp03)
             If Not System.IO.Directory.Exists(g_vOut03) Then Directory.CreateDirectory(g_vOut03)
         Catch ex As Exception
-            MsgBox(ex.Message, CType(MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, MsgBoxStyle), ex.InnerException)
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, ex.InnerException)
         End Try
     End Sub
 
@@ -89,7 +89,7 @@ Public Class FrmMain
         Dim msg As String = "Error: " & ex.ErrorType.ToString & vbCr
         msg = msg & "Message: " & ex.message & vbCr
         msg = msg & "Inner Exception: " & ex.innerException
-        MsgBox(msg, CType(MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, MsgBoxStyle), "MRU Menu Error")
+        MsgBox(msg, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "MRU Menu Error")
     End Sub
 
     ''' <summary>
@@ -173,7 +173,7 @@ Public Class FrmMain
             End If
 
         Catch ex As Exception
-            MsgBox(ex.Message, CType(MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, MsgBoxStyle), ex.InnerException)
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, ex.InnerException)
         End Try
     End Sub
 
@@ -192,11 +192,11 @@ Public Class FrmMain
                 ' The file is saved under the name chosen in the dialog; the filter only suggests
                 ' the .hpg extension.
                 view.SalvaVecchioStile(sfdSave.FileName)
-                MsgBox(IniRead(g_vLanguage, g_vKeyLanguage, "S0010", "", False), CType(MsgBoxStyle.OkOnly + MsgBoxStyle.Information, MsgBoxStyle), Application.ProductName)
+                MsgBox(IniRead(g_vLanguage, g_vKeyLanguage, "S0010", "", False), MsgBoxStyle.OkOnly + MsgBoxStyle.Information, Application.ProductName)
                 M0008.Enabled = False
             End If
         Catch ex As Exception
-            MsgBox(ex.Message, CType(MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, MsgBoxStyle), ex.InnerException)
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, ex.InnerException)
         End Try
     End Sub
 
@@ -219,7 +219,7 @@ Public Class FrmMain
                 TimerExportImage.Enabled = True
             End If
         Catch ex As Exception
-            MsgBox(ex.Message, CType(MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, MsgBoxStyle), ex.InnerException)
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, ex.InnerException)
         End Try
     End Sub
 
@@ -230,9 +230,9 @@ Public Class FrmMain
             Using btmpImage As Bitmap = TakeScreenShot(view)
                 btmpImage.Save(g_vImgPath, System.Drawing.Imaging.ImageFormat.Png)
             End Using
-            MsgBox(IniRead(g_vLanguage, g_vKeyLanguage, "S0010", "", False), CType(MsgBoxStyle.OkOnly + MsgBoxStyle.Information, MsgBoxStyle), Application.ProductName)
+            MsgBox(IniRead(g_vLanguage, g_vKeyLanguage, "S0010", "", False), MsgBoxStyle.OkOnly + MsgBoxStyle.Information, Application.ProductName)
         Catch ex As Exception
-            MsgBox(ex.Message, CType(MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, MsgBoxStyle), ex.InnerException)
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, ex.InnerException)
         End Try
     End Sub
 

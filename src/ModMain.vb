@@ -130,7 +130,7 @@ CaricaConfig:
                     g_vKeyLanguage = sOut
                     g_vLanguage = AddBackSlash(g_vPathLanguage) & g_vKeyLanguage & ".lang"
                     If Not File.Exists(g_vLanguage) Then
-                        MsgBox("Sorry but the language select don't exist. :( try to restart a program with another language or check if language is present in: " & ChrW(13) & ChrW(10) & g_vPathLanguage)
+                        MsgBox("Sorry but the language select don't exist. :( try to restart a program with another language or check if language is present in: " & vbCrLf & g_vPathLanguage)
                     End If
                 End If
                 sOut = String.Empty
@@ -559,7 +559,7 @@ CaricaConfig:
             End If
             Throw New Exception(sErrore)
         End If
-        Return IIf(iRetVal = 0, False, True)
+        Return iRetVal <> 0
     End Function
 
 #End Region

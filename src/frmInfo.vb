@@ -17,7 +17,7 @@ Public Class FrmInfo
         Me.Text = g_vAppName & " " & g_vAppVersion
         Me.txtAppName.Text = g_vAppName
         Me.txtAppVersion.Text = g_vAppVersion
-        Me.txtAppCopyright.Text = CStr(g_vAppCopyright)
+        Me.txtAppCopyright.Text = g_vAppCopyright
         Me.txtAppWeb.Text = g_vAppWeb
         Me.txtAppMail.Text = g_vAppMail
         Me.txtAppYoutube.Text = g_vAppYoutube

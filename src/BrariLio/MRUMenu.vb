@@ -509,7 +509,7 @@ Public Class MRUMenu
 
     Private Sub _listbox_KeyPressed(sender As Object, e As KeyEventArgs) Handles _listbox.KeyUp
         If e.KeyCode = Keys.Escape Then _frm.Close()
-        If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Enter Then openSelected()
+        If e.KeyCode = Keys.Enter Then openSelected()
     End Sub
 
 
