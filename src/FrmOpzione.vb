@@ -93,20 +93,17 @@ Public Class FrmOpzione
         ' FindString matches the first item that starts with the stored text, ignoring case. No
         ' match returns -1, which leaves the combo empty, and SaveIniFile then writes an empty
         ' format.
-        Dim index1 As Integer = cmbFor01.FindString(g_vFor01)
-        cmbFor01.SelectedIndex = index1
+        cmbFor01.SelectedIndex = cmbFor01.FindString(g_vFor01)
 
         'Spooling2
         txtImp02.Text = g_vImp02
         txtOut02.Text = g_vOut02
-        Dim index2 As Integer = cmbFor02.FindString(g_vFor02)
-        cmbFor02.SelectedIndex = index2
+        cmbFor02.SelectedIndex = cmbFor02.FindString(g_vFor02)
 
         'Spooling3
         txtImp03.Text = g_vImp03
         txtOut03.Text = g_vOut03
-        Dim index3 As Integer = cmbFor03.FindString(g_vFor03)
-        cmbFor03.SelectedIndex = index3
+        cmbFor03.SelectedIndex = cmbFor03.FindString(g_vFor03)
 
         'Costumizati
         txtAppName.Text = g_vAppName
@@ -204,7 +201,6 @@ Public Class FrmOpzione
     End Sub
 
     Private Sub LoadCombo()
-        Dim idx As Integer
         Try
             CmbLanguage.Items.Clear()
             'Caricamento lingua
@@ -217,9 +213,8 @@ Public Class FrmOpzione
                 End If
             Next
 
-            ' With no prefix match idx is -1 and nothing is selected.
-            idx = CmbLanguage.FindString(g_vKeyLanguage)
-            CmbLanguage.SelectedIndex = idx
+            ' With no prefix match FindString gives -1 and nothing is selected.
+            CmbLanguage.SelectedIndex = CmbLanguage.FindString(g_vKeyLanguage)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, ex.InnerException)
         End Try

@@ -226,10 +226,8 @@ Public Class MRUMenu
     End Sub
 
     Public Sub Clear()
-        Dim Res As MsgBoxResult
-        Res = MsgBox("Sei sicuro di rimuovere i file recenti?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "QualaRen")
         ' Answering No leaves the list unchanged.
-        If Res = MsgBoxResult.Yes Then
+        If MsgBox("Sei sicuro di rimuovere i file recenti?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "QualaRen") = MsgBoxResult.Yes Then
             _MruList.Clear()
             buildMenu()
         End If
@@ -345,10 +343,9 @@ Public Class MRUMenu
 
         _btnOpen.Left = _frm.Width - _btnOpen.Width - 25
 
-        Dim size As New System.Drawing.Size(_frm.Width, _frm.Height)
         ' The measured size becomes the minimum, so the user can enlarge the dialog but not shrink
         ' it.
-        _frm.MinimumSize = size
+        _frm.MinimumSize = _frm.Size
 
         ' Show form
         _frm.ShowDialog(_owner)
@@ -426,7 +423,6 @@ Public Class MRUMenu
 
         Dim item As MruItem
         Dim Element As ToolStripMenuItem
-        item = New MruItem()
         Dim menuNumber As Integer = 1
         _mru.DropDownItems.Clear()
         For Each item In _MruList
@@ -446,7 +442,7 @@ Public Class MRUMenu
 
         If _MruList.Count > 0 And (_showClear = True) Then
             _mru.DropDownItems.Add("-")
-            Element = _mru.DropDownItems.Add(_showClearText, Nothing, AddressOf Clear)
+            _mru.DropDownItems.Add(_showClearText, Nothing, AddressOf Clear)
         End If
 
         ' An empty list leaves the Recent menu greyed out.
