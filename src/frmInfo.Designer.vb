@@ -41,9 +41,9 @@ Partial Class FrmInfo
         Me.txtAppName = New System.Windows.Forms.TextBox()
         Me.lb1 = New System.Windows.Forms.Label()
         Me.btnWEB = New System.Windows.Forms.Button()
-        Me.Button1 = New System.Windows.Forms.Button()
-        Me.Button2 = New System.Windows.Forms.Button()
-        Me.Button3 = New System.Windows.Forms.Button()
+        Me.btnMail = New System.Windows.Forms.Button()
+        Me.btnFacebook = New System.Windows.Forms.Button()
+        Me.btnYoutube = New System.Windows.Forms.Button()
         Me.Pic = New System.Windows.Forms.PictureBox()
         Me.gb2.SuspendLayout()
         Me.gb1.SuspendLayout()
@@ -61,9 +61,9 @@ Partial Class FrmInfo
         '
         'gb2
         '
-        Me.gb2.Controls.Add(Me.Button3)
-        Me.gb2.Controls.Add(Me.Button2)
-        Me.gb2.Controls.Add(Me.Button1)
+        Me.gb2.Controls.Add(Me.btnYoutube)
+        Me.gb2.Controls.Add(Me.btnFacebook)
+        Me.gb2.Controls.Add(Me.btnMail)
         Me.gb2.Controls.Add(Me.btnWEB)
         Me.gb2.Controls.Add(Me.lb7)
         Me.gb2.Controls.Add(Me.lb6)
@@ -229,32 +229,32 @@ Partial Class FrmInfo
         Me.btnWEB.Text = "Vai"
         Me.btnWEB.UseVisualStyleBackColor = True
         '
-        'Button1
+        'btnMail
         '
-        Me.Button1.Location = New System.Drawing.Point(377, 117)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(43, 23)
-        Me.Button1.TabIndex = 11
-        Me.Button1.Text = "Vai"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.btnMail.Location = New System.Drawing.Point(377, 117)
+        Me.btnMail.Name = "btnMail"
+        Me.btnMail.Size = New System.Drawing.Size(43, 23)
+        Me.btnMail.TabIndex = 11
+        Me.btnMail.Text = "Vai"
+        Me.btnMail.UseVisualStyleBackColor = True
         '
-        'Button2
+        'btnFacebook
         '
-        Me.Button2.Location = New System.Drawing.Point(377, 157)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(43, 23)
-        Me.Button2.TabIndex = 12
-        Me.Button2.Text = "Vai"
-        Me.Button2.UseVisualStyleBackColor = True
+        Me.btnFacebook.Location = New System.Drawing.Point(377, 157)
+        Me.btnFacebook.Name = "btnFacebook"
+        Me.btnFacebook.Size = New System.Drawing.Size(43, 23)
+        Me.btnFacebook.TabIndex = 12
+        Me.btnFacebook.Text = "Vai"
+        Me.btnFacebook.UseVisualStyleBackColor = True
         '
-        'Button3
+        'btnYoutube
         '
-        Me.Button3.Location = New System.Drawing.Point(377, 195)
-        Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(43, 23)
-        Me.Button3.TabIndex = 13
-        Me.Button3.Text = "Vai"
-        Me.Button3.UseVisualStyleBackColor = True
+        Me.btnYoutube.Location = New System.Drawing.Point(377, 195)
+        Me.btnYoutube.Name = "btnYoutube"
+        Me.btnYoutube.Size = New System.Drawing.Size(43, 23)
+        Me.btnYoutube.TabIndex = 13
+        Me.btnYoutube.Text = "Vai"
+        Me.btnYoutube.UseVisualStyleBackColor = True
         '
         'Pic
         '
@@ -310,8 +310,8 @@ Partial Class FrmInfo
     Friend WithEvents txtAppName As TextBox
     Friend WithEvents lb1 As Label
     Friend WithEvents Pic As PictureBox
-    Friend WithEvents Button3 As Button
-    Friend WithEvents Button2 As Button
-    Friend WithEvents Button1 As Button
+    Friend WithEvents btnYoutube As Button
+    Friend WithEvents btnFacebook As Button
+    Friend WithEvents btnMail As Button
     Friend WithEvents btnWEB As Button
 End Class

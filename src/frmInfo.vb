@@ -56,17 +56,17 @@ Public Class FrmInfo
         System.Diagnostics.Process.Start(g_vAppWeb)
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub BtnMail_Click(sender As Object, e As EventArgs) Handles btnMail.Click
         ' The mailto: prefix makes the shell open the default mail client with this address as the
         ' recipient.
         System.Diagnostics.Process.Start("mailto:" & g_vAppMail)
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+    Private Sub BtnFacebook_Click(sender As Object, e As EventArgs) Handles btnFacebook.Click
         System.Diagnostics.Process.Start(g_vAppFacebook)
     End Sub
 
-    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
+    Private Sub BtnYoutube_Click(sender As Object, e As EventArgs) Handles btnYoutube.Click
         System.Diagnostics.Process.Start(g_vAppYoutube)
     End Sub
     ' FINE BUTTON
