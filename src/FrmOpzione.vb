@@ -71,11 +71,11 @@ Public Class FrmOpzione
 
     Private Sub FrmOpzioni_Closing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ' The close is never cancelled: Yes saves first, No just drops the pending changes.
-        If sValueBool Then
+        If g_vOptionsChanged Then
             If MsgBox(IniRead(g_vLanguage, g_vKeyLanguage, "S0001", "", False), vbYesNo + MsgBoxStyle.Information, My.Application.Info.AssemblyName) = vbYes Then
                 SaveAll()
             Else
-                sValueBool = False
+                g_vOptionsChanged = False
             End If
         End If
     End Sub
@@ -123,12 +123,12 @@ Public Class FrmOpzione
         ' every opened form would count as changed.
         O0025.Checked = g_vDelFile
         'disabilita tasto btnSaveAndExit
-        sValueBool = False
+        g_vOptionsChanged = False
         BtnSaveAndExit.Enabled = False
     End Sub
 
     ''' <summary>
-    ''' The form stays open after saving. SaveAll clears sValueBool, so closing afterwards asks
+    ''' The form stays open after saving. SaveAll clears g_vOptionsChanged, so closing afterwards asks
     ''' nothing.
     ''' </summary>
     Private Sub BtnSaveAndExit_Click(sender As Object, e As EventArgs) Handles BtnSaveAndExit.Click
@@ -152,7 +152,7 @@ Public Class FrmOpzione
         'disabilita tasto btnSaveAndExit
         BtnSaveAndExit.Enabled = False
         'resettaValore Salva
-        sValueBool = False
+        g_vOptionsChanged = False
     End Sub
 
     ''' <summary>
@@ -228,7 +228,7 @@ Public Class FrmOpzione
             CmbLanguage.Enabled = True
             BtnSaveAndExit.Enabled = True
             BtnChangeLanguage.Enabled = False
-            sValueBool = True
+            g_vOptionsChanged = True
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, ex.InnerException)
         End Try
@@ -285,7 +285,7 @@ Public Class FrmOpzione
             If FBD.ShowDialog = DialogResult.OK Then
                 TxtInitHPGL.Text = FBD.SelectedPath
                 BtnSaveAndExit.Enabled = True
-                sValueBool = True
+                g_vOptionsChanged = True
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, ex.InnerException)
@@ -298,7 +298,7 @@ Public Class FrmOpzione
             If FBD.ShowDialog = DialogResult.OK Then
                 TxtInitISO.Text = FBD.SelectedPath
                 BtnSaveAndExit.Enabled = True
-                sValueBool = True
+                g_vOptionsChanged = True
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, ex.InnerException)
@@ -316,15 +316,15 @@ Public Class FrmOpzione
 #Region "Spooling Insert Import Out and Format"
 #Region "Format"
     Private Sub CmbFor01_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbFor01.SelectedIndexChanged
-        sValueBool = True
+        g_vOptionsChanged = True
         BtnSaveAndExit.Enabled = True
     End Sub
     Private Sub CmbFor02_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbFor02.SelectedIndexChanged
-        sValueBool = True
+        g_vOptionsChanged = True
         BtnSaveAndExit.Enabled = True
     End Sub
     Private Sub CmbFor03_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbFor03.SelectedIndexChanged
-        sValueBool = True
+        g_vOptionsChanged = True
         BtnSaveAndExit.Enabled = True
     End Sub
 #End Region
@@ -334,7 +334,7 @@ Public Class FrmOpzione
             If FBD.ShowDialog = DialogResult.OK Then
                 txtImp01.Text = FBD.SelectedPath
                 BtnSaveAndExit.Enabled = True
-                sValueBool = True
+                g_vOptionsChanged = True
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, ex.InnerException)
@@ -346,7 +346,7 @@ Public Class FrmOpzione
             If FBD.ShowDialog = DialogResult.OK Then
                 txtImp02.Text = FBD.SelectedPath
                 BtnSaveAndExit.Enabled = True
-                sValueBool = True
+                g_vOptionsChanged = True
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, ex.InnerException)
@@ -358,7 +358,7 @@ Public Class FrmOpzione
             If FBD.ShowDialog = DialogResult.OK Then
                 txtImp03.Text = FBD.SelectedPath
                 BtnSaveAndExit.Enabled = True
-                sValueBool = True
+                g_vOptionsChanged = True
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, ex.InnerException)
@@ -373,7 +373,7 @@ Public Class FrmOpzione
             If FBD.ShowDialog = DialogResult.OK Then
                 txtOut01.Text = FBD.SelectedPath
                 BtnSaveAndExit.Enabled = True
-                sValueBool = True
+                g_vOptionsChanged = True
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, ex.InnerException)
@@ -385,7 +385,7 @@ Public Class FrmOpzione
             If FBD.ShowDialog = DialogResult.OK Then
                 txtOut02.Text = FBD.SelectedPath
                 BtnSaveAndExit.Enabled = True
-                sValueBool = True
+                g_vOptionsChanged = True
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, ex.InnerException)
@@ -396,7 +396,7 @@ Public Class FrmOpzione
             If FBD.ShowDialog = DialogResult.OK Then
                 txtOut03.Text = FBD.SelectedPath
                 BtnSaveAndExit.Enabled = True
-                sValueBool = True
+                g_vOptionsChanged = True
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, ex.InnerException)
@@ -409,42 +409,42 @@ Public Class FrmOpzione
 #Region "Costumizzazione"
     Private Sub TxtAppName_TextChanged(sender As Object, e As EventArgs) Handles txtAppName.TextChanged
         BtnSaveAndExit.Enabled = True
-        sValueBool = True
+        g_vOptionsChanged = True
     End Sub
 
     Private Sub TxtAppVersion_TextChanged(sender As Object, e As EventArgs) Handles txtAppVersion.TextChanged
         BtnSaveAndExit.Enabled = True
-        sValueBool = True
+        g_vOptionsChanged = True
     End Sub
 
     Private Sub TxtAppCopyright_TextChanged(sender As Object, e As EventArgs) Handles txtAppCopyright.TextChanged
         BtnSaveAndExit.Enabled = True
-        sValueBool = True
+        g_vOptionsChanged = True
     End Sub
 
     Private Sub TxtAppSplashcreen_TextChanged(sender As Object, e As EventArgs) Handles txtAppSplashcreen.TextChanged
         BtnSaveAndExit.Enabled = True
-        sValueBool = True
+        g_vOptionsChanged = True
     End Sub
 
     Private Sub TxtAppWeb_TextChanged(sender As Object, e As EventArgs) Handles txtAppWeb.TextChanged
         BtnSaveAndExit.Enabled = True
-        sValueBool = True
+        g_vOptionsChanged = True
     End Sub
 
     Private Sub TxtAppMail_TextChanged(sender As Object, e As EventArgs) Handles txtAppMail.TextChanged
         BtnSaveAndExit.Enabled = True
-        sValueBool = True
+        g_vOptionsChanged = True
     End Sub
 
     Private Sub TxtAppFacebook_TextChanged(sender As Object, e As EventArgs) Handles txtAppFacebook.TextChanged
         BtnSaveAndExit.Enabled = True
-        sValueBool = True
+        g_vOptionsChanged = True
     End Sub
 
     Private Sub TxtAppYoutube_TextChanged(sender As Object, e As EventArgs) Handles txtAppYoutube.TextChanged
         BtnSaveAndExit.Enabled = True
-        sValueBool = True
+        g_vOptionsChanged = True
     End Sub
 
     Private Sub BtnSelectSplash_Click(sender As Object, e As EventArgs) Handles btnSelectSplash.Click
@@ -464,7 +464,7 @@ Public Class FrmOpzione
             ' user answers No on close.
             g_vAppSplash = oDLG.FileName
             BtnSaveAndExit.Enabled = True
-            sValueBool = True
+            g_vOptionsChanged = True
         End If
 
     End Sub
@@ -483,14 +483,14 @@ Public Class FrmOpzione
             txtAppLogo.Text = oDLG.FileName
             g_vAppLogo = oDLG.FileName
             BtnSaveAndExit.Enabled = True
-            sValueBool = True
+            g_vOptionsChanged = True
         End If
     End Sub
 
     Private Sub BtnDefault_Click(sender As Object, e As EventArgs) Handles btnDefault.Click
 
         If MsgBox(IniRead(g_vLanguage, g_vKeyLanguage, "S0012", "", False), vbYesNo + MsgBoxStyle.Information, My.Application.Info.AssemblyName) = vbYes Then
-            sValueBool = True
+            g_vOptionsChanged = True
 
             TxtInitHPGL.Text = AddBackSlash(g_vPathData) & "Files\HPGL"
             TxtInitISO.Text = AddBackSlash(g_vPathData) & "Files\ISO"
@@ -535,12 +535,12 @@ Public Class FrmOpzione
 #Region "CheckBox"
 
     Private Sub O0024_CheckedChanged(sender As Object, e As EventArgs) Handles O0024.CheckedChanged
-        sValueBool = True
+        g_vOptionsChanged = True
         BtnSaveAndExit.Enabled = True
     End Sub
 
     Private Sub O0025_CheckedChanged(sender As Object, e As EventArgs) Handles O0025.CheckedChanged
-        sValueBool = True
+        g_vOptionsChanged = True
         BtnSaveAndExit.Enabled = True
     End Sub
 #End Region

@@ -53,7 +53,7 @@ Module ModMain
     Public g_vKeyCostumization As String = "Costumization"
 
     ' Variabili Pubbliche.
-    Public sValueBool As Boolean = False
+    Public g_vOptionsChanged As Boolean = False
 
     Public g_vImgPath As String = String.Empty
 
