@@ -425,8 +425,8 @@ Public Class FrmMain
         '********************************************************
 
         fswMonitor1.Path = SystemPath(AddBackSlash(g_vImp01))
-        ' "*.*" passes every new file to IsFileOpen whatever its extension; the type used comes
-        ' from g_vTipo1-3, not from the name.
+        ' "*.*" passes every new file to ConvertSpoolFile whatever its extension; the type used
+        ' comes from g_vTipo1-3, not from the name.
         fswMonitor1.Filter = "*.*"
         fswMonitor1.EnableRaisingEvents = True
 
@@ -468,15 +468,15 @@ Public Class FrmMain
     End Sub
 
     Private Sub FswMonitor1_Created(sender As Object, e As FileSystemEventArgs) Handles fswMonitor1.Created
-        IsFileOpen(New FileInfo(e.FullPath), e.FullPath, g_vTipo1, 1)
+        ConvertSpoolFile(New FileInfo(e.FullPath), e.FullPath, g_vTipo1, 1)
     End Sub
 
     Private Sub FswMonitor2_Created(sender As Object, e As FileSystemEventArgs) Handles fswMonitor2.Created
-        IsFileOpen(New FileInfo(e.FullPath), e.FullPath, g_vTipo2, 2)
+        ConvertSpoolFile(New FileInfo(e.FullPath), e.FullPath, g_vTipo2, 2)
     End Sub
 
     Private Sub FswMonitor3_Created(sender As Object, e As FileSystemEventArgs) Handles fswMonitor3.Created
-        IsFileOpen(New FileInfo(e.FullPath), e.FullPath, g_vTipo3, 3)
+        ConvertSpoolFile(New FileInfo(e.FullPath), e.FullPath, g_vTipo3, 3)
     End Sub
 
 
@@ -486,7 +486,7 @@ Public Class FrmMain
     ''' the file but saves nothing. The watchers use SynchronizingObject = Me, so this runs on the
     ''' UI thread, and each Sleep freezes the form.
     ''' </summary>
-    Private Sub IsFileOpen(ByVal [file] As FileInfo, ByVal sFiles As String, ByVal sTipo As Integer, ByVal sSpool As Integer)
+    Private Sub ConvertSpoolFile(ByVal [file] As FileInfo, ByVal sFiles As String, ByVal sTipo As Integer, ByVal sSpool As Integer)
         Dim st As FileStream = Nothing
         Dim i As Integer = 0
         Do
