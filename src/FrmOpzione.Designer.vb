@@ -46,7 +46,7 @@ Partial Class FrmOpzione
         Me.gb3 = New System.Windows.Forms.GroupBox()
         Me.f3 = New System.Windows.Forms.Label()
         Me.cmbFor03 = New System.Windows.Forms.ComboBox()
-        Me.bhtnSelectOUT3 = New System.Windows.Forms.Button()
+        Me.btnSelectOUT3 = New System.Windows.Forms.Button()
         Me.txtOut03 = New System.Windows.Forms.TextBox()
         Me.o3 = New System.Windows.Forms.Label()
         Me.btnSelectIN3 = New System.Windows.Forms.Button()
@@ -55,7 +55,7 @@ Partial Class FrmOpzione
         Me.gb2 = New System.Windows.Forms.GroupBox()
         Me.f2 = New System.Windows.Forms.Label()
         Me.cmbFor02 = New System.Windows.Forms.ComboBox()
-        Me.bhtnSelectOUT2 = New System.Windows.Forms.Button()
+        Me.btnSelectOUT2 = New System.Windows.Forms.Button()
         Me.txtOut02 = New System.Windows.Forms.TextBox()
         Me.o2 = New System.Windows.Forms.Label()
         Me.btnSelectIN2 = New System.Windows.Forms.Button()
@@ -64,7 +64,7 @@ Partial Class FrmOpzione
         Me.gb1 = New System.Windows.Forms.GroupBox()
         Me.f1 = New System.Windows.Forms.Label()
         Me.cmbFor01 = New System.Windows.Forms.ComboBox()
-        Me.bhtnSelectOUT1 = New System.Windows.Forms.Button()
+        Me.btnSelectOUT1 = New System.Windows.Forms.Button()
         Me.txtOut01 = New System.Windows.Forms.TextBox()
         Me.o1 = New System.Windows.Forms.Label()
         Me.btnSelectIN1 = New System.Windows.Forms.Button()
@@ -85,8 +85,8 @@ Partial Class FrmOpzione
         Me.txtAppCopyright = New System.Windows.Forms.TextBox()
         Me.lbAppCopyright = New System.Windows.Forms.Label()
         Me.btnSelectSplash = New System.Windows.Forms.Button()
-        Me.txtAppSplashcreen = New System.Windows.Forms.TextBox()
-        Me.lbSplascreen = New System.Windows.Forms.Label()
+        Me.txtAppSplash = New System.Windows.Forms.TextBox()
+        Me.lbSplash = New System.Windows.Forms.Label()
         Me.txtAppVersion = New System.Windows.Forms.TextBox()
         Me.lbAppVersion = New System.Windows.Forms.Label()
         Me.txtAppName = New System.Windows.Forms.TextBox()
@@ -311,7 +311,7 @@ Partial Class FrmOpzione
         '
         Me.gb3.Controls.Add(Me.f3)
         Me.gb3.Controls.Add(Me.cmbFor03)
-        Me.gb3.Controls.Add(Me.bhtnSelectOUT3)
+        Me.gb3.Controls.Add(Me.btnSelectOUT3)
         Me.gb3.Controls.Add(Me.txtOut03)
         Me.gb3.Controls.Add(Me.o3)
         Me.gb3.Controls.Add(Me.btnSelectIN3)
@@ -343,14 +343,14 @@ Partial Class FrmOpzione
         Me.cmbFor03.Size = New System.Drawing.Size(140, 21)
         Me.cmbFor03.TabIndex = 16
         '
-        'bhtnSelectOUT3
+        'btnSelectOUT3
         '
-        Me.bhtnSelectOUT3.Location = New System.Drawing.Point(708, 41)
-        Me.bhtnSelectOUT3.Name = "bhtnSelectOUT3"
-        Me.bhtnSelectOUT3.Size = New System.Drawing.Size(56, 21)
-        Me.bhtnSelectOUT3.TabIndex = 15
-        Me.bhtnSelectOUT3.Text = "..."
-        Me.bhtnSelectOUT3.UseVisualStyleBackColor = True
+        Me.btnSelectOUT3.Location = New System.Drawing.Point(708, 41)
+        Me.btnSelectOUT3.Name = "btnSelectOUT3"
+        Me.btnSelectOUT3.Size = New System.Drawing.Size(56, 21)
+        Me.btnSelectOUT3.TabIndex = 15
+        Me.btnSelectOUT3.Text = "..."
+        Me.btnSelectOUT3.UseVisualStyleBackColor = True
         '
         'txtOut03
         '
@@ -399,7 +399,7 @@ Partial Class FrmOpzione
         '
         Me.gb2.Controls.Add(Me.f2)
         Me.gb2.Controls.Add(Me.cmbFor02)
-        Me.gb2.Controls.Add(Me.bhtnSelectOUT2)
+        Me.gb2.Controls.Add(Me.btnSelectOUT2)
         Me.gb2.Controls.Add(Me.txtOut02)
         Me.gb2.Controls.Add(Me.o2)
         Me.gb2.Controls.Add(Me.btnSelectIN2)
@@ -431,14 +431,14 @@ Partial Class FrmOpzione
         Me.cmbFor02.Size = New System.Drawing.Size(140, 21)
         Me.cmbFor02.TabIndex = 16
         '
-        'bhtnSelectOUT2
+        'btnSelectOUT2
         '
-        Me.bhtnSelectOUT2.Location = New System.Drawing.Point(708, 41)
-        Me.bhtnSelectOUT2.Name = "bhtnSelectOUT2"
-        Me.bhtnSelectOUT2.Size = New System.Drawing.Size(56, 21)
-        Me.bhtnSelectOUT2.TabIndex = 15
-        Me.bhtnSelectOUT2.Text = "..."
-        Me.bhtnSelectOUT2.UseVisualStyleBackColor = True
+        Me.btnSelectOUT2.Location = New System.Drawing.Point(708, 41)
+        Me.btnSelectOUT2.Name = "btnSelectOUT2"
+        Me.btnSelectOUT2.Size = New System.Drawing.Size(56, 21)
+        Me.btnSelectOUT2.TabIndex = 15
+        Me.btnSelectOUT2.Text = "..."
+        Me.btnSelectOUT2.UseVisualStyleBackColor = True
         '
         'txtOut02
         '
@@ -487,7 +487,7 @@ Partial Class FrmOpzione
         '
         Me.gb1.Controls.Add(Me.f1)
         Me.gb1.Controls.Add(Me.cmbFor01)
-        Me.gb1.Controls.Add(Me.bhtnSelectOUT1)
+        Me.gb1.Controls.Add(Me.btnSelectOUT1)
         Me.gb1.Controls.Add(Me.txtOut01)
         Me.gb1.Controls.Add(Me.o1)
         Me.gb1.Controls.Add(Me.btnSelectIN1)
@@ -519,14 +519,14 @@ Partial Class FrmOpzione
         Me.cmbFor01.Size = New System.Drawing.Size(140, 21)
         Me.cmbFor01.TabIndex = 16
         '
-        'bhtnSelectOUT1
+        'btnSelectOUT1
         '
-        Me.bhtnSelectOUT1.Location = New System.Drawing.Point(708, 41)
-        Me.bhtnSelectOUT1.Name = "bhtnSelectOUT1"
-        Me.bhtnSelectOUT1.Size = New System.Drawing.Size(56, 21)
-        Me.bhtnSelectOUT1.TabIndex = 15
-        Me.bhtnSelectOUT1.Text = "..."
-        Me.bhtnSelectOUT1.UseVisualStyleBackColor = True
+        Me.btnSelectOUT1.Location = New System.Drawing.Point(708, 41)
+        Me.btnSelectOUT1.Name = "btnSelectOUT1"
+        Me.btnSelectOUT1.Size = New System.Drawing.Size(56, 21)
+        Me.btnSelectOUT1.TabIndex = 15
+        Me.btnSelectOUT1.Text = "..."
+        Me.btnSelectOUT1.UseVisualStyleBackColor = True
         '
         'txtOut01
         '
@@ -589,8 +589,8 @@ Partial Class FrmOpzione
         Me.TabPage2.Controls.Add(Me.txtAppCopyright)
         Me.TabPage2.Controls.Add(Me.lbAppCopyright)
         Me.TabPage2.Controls.Add(Me.btnSelectSplash)
-        Me.TabPage2.Controls.Add(Me.txtAppSplashcreen)
-        Me.TabPage2.Controls.Add(Me.lbSplascreen)
+        Me.TabPage2.Controls.Add(Me.txtAppSplash)
+        Me.TabPage2.Controls.Add(Me.lbSplash)
         Me.TabPage2.Controls.Add(Me.txtAppVersion)
         Me.TabPage2.Controls.Add(Me.lbAppVersion)
         Me.TabPage2.Controls.Add(Me.txtAppName)
@@ -718,22 +718,22 @@ Partial Class FrmOpzione
         Me.btnSelectSplash.Text = "..."
         Me.btnSelectSplash.UseVisualStyleBackColor = True
         '
-        'txtAppSplashcreen
+        'txtAppSplash
         '
-        Me.txtAppSplashcreen.Enabled = False
-        Me.txtAppSplashcreen.Location = New System.Drawing.Point(22, 71)
-        Me.txtAppSplashcreen.Name = "txtAppSplashcreen"
-        Me.txtAppSplashcreen.Size = New System.Drawing.Size(717, 21)
-        Me.txtAppSplashcreen.TabIndex = 5
+        Me.txtAppSplash.Enabled = False
+        Me.txtAppSplash.Location = New System.Drawing.Point(22, 71)
+        Me.txtAppSplash.Name = "txtAppSplash"
+        Me.txtAppSplash.Size = New System.Drawing.Size(717, 21)
+        Me.txtAppSplash.TabIndex = 5
         '
-        'lbSplascreen
+        'lbSplash
         '
-        Me.lbSplascreen.AutoSize = True
-        Me.lbSplascreen.Location = New System.Drawing.Point(19, 55)
-        Me.lbSplascreen.Name = "lbSplascreen"
-        Me.lbSplascreen.Size = New System.Drawing.Size(75, 13)
-        Me.lbSplascreen.TabIndex = 4
-        Me.lbSplascreen.Text = "Splascreen:"
+        Me.lbSplash.AutoSize = True
+        Me.lbSplash.Location = New System.Drawing.Point(19, 55)
+        Me.lbSplash.Name = "lbSplash"
+        Me.lbSplash.Size = New System.Drawing.Size(75, 13)
+        Me.lbSplash.TabIndex = 4
+        Me.lbSplash.Text = "Splascreen:"
         '
         'txtAppVersion
         '
@@ -835,7 +835,7 @@ Partial Class FrmOpzione
     Friend WithEvents gb3 As GroupBox
     Friend WithEvents f3 As Label
     Friend WithEvents cmbFor03 As ComboBox
-    Friend WithEvents bhtnSelectOUT3 As Button
+    Friend WithEvents btnSelectOUT3 As Button
     Friend WithEvents txtOut03 As TextBox
     Friend WithEvents o3 As Label
     Friend WithEvents btnSelectIN3 As Button
@@ -844,7 +844,7 @@ Partial Class FrmOpzione
     Friend WithEvents gb2 As GroupBox
     Friend WithEvents f2 As Label
     Friend WithEvents cmbFor02 As ComboBox
-    Friend WithEvents bhtnSelectOUT2 As Button
+    Friend WithEvents btnSelectOUT2 As Button
     Friend WithEvents txtOut02 As TextBox
     Friend WithEvents o2 As Label
     Friend WithEvents btnSelectIN2 As Button
@@ -853,7 +853,7 @@ Partial Class FrmOpzione
     Friend WithEvents gb1 As GroupBox
     Friend WithEvents f1 As Label
     Friend WithEvents cmbFor01 As ComboBox
-    Friend WithEvents bhtnSelectOUT1 As Button
+    Friend WithEvents btnSelectOUT1 As Button
     Friend WithEvents txtOut01 As TextBox
     Friend WithEvents o1 As Label
     Friend WithEvents btnSelectIN1 As Button
@@ -874,8 +874,8 @@ Partial Class FrmOpzione
     Friend WithEvents txtAppCopyright As TextBox
     Friend WithEvents lbAppCopyright As Label
     Friend WithEvents btnSelectSplash As Button
-    Friend WithEvents txtAppSplashcreen As TextBox
-    Friend WithEvents lbSplascreen As Label
+    Friend WithEvents txtAppSplash As TextBox
+    Friend WithEvents lbSplash As Label
     Friend WithEvents txtAppVersion As TextBox
     Friend WithEvents lbAppVersion As Label
     Friend WithEvents txtAppName As TextBox

@@ -55,7 +55,7 @@ Public Class FrmOpzione
         lbAppName.Text = IniRead(g_vLanguage, g_vKeyLanguage, "O0016", "", False)
         lbAppVersion.Text = IniRead(g_vLanguage, g_vKeyLanguage, "O0017", "", False)
         lbAppCopyright.Text = IniRead(g_vLanguage, g_vKeyLanguage, "O0018", "", False)
-        lbSplascreen.Text = IniRead(g_vLanguage, g_vKeyLanguage, "O0019", "", False)
+        lbSplash.Text = IniRead(g_vLanguage, g_vKeyLanguage, "O0019", "", False)
         lbLogo.Text = IniRead(g_vLanguage, g_vKeyLanguage, "O0020", "", False)
         lbWeb.Text = IniRead(g_vLanguage, g_vKeyLanguage, "M0028", "", False)
         lbMail.Text = IniRead(g_vLanguage, g_vKeyLanguage, "O0022", "", False)
@@ -109,7 +109,7 @@ Public Class FrmOpzione
         txtAppName.Text = g_vAppName
         txtAppVersion.Text = g_vAppVersion
         txtAppCopyright.Text = g_vAppCopyright
-        txtAppSplashcreen.Text = g_vAppSplash
+        txtAppSplash.Text = g_vAppSplash
         txtAppWeb.Text = g_vAppWeb
         txtAppMail.Text = g_vAppMail
         txtAppLogo.Text = g_vAppLogo
@@ -189,7 +189,7 @@ Public Class FrmOpzione
             IniWrite(g_vConfigPath, g_vKeyCostumization, "AppName", txtAppName.Text, False)
             IniWrite(g_vConfigPath, g_vKeyCostumization, "AppVersion", txtAppVersion.Text, False)
             IniWrite(g_vConfigPath, g_vKeyCostumization, "AppCopyright", txtAppCopyright.Text, False)
-            IniWrite(g_vConfigPath, g_vKeyCostumization, "AppSplash", txtAppSplashcreen.Text, False)
+            IniWrite(g_vConfigPath, g_vKeyCostumization, "AppSplash", txtAppSplash.Text, False)
             IniWrite(g_vConfigPath, g_vKeyCostumization, "AppWeb", txtAppWeb.Text, False)
             IniWrite(g_vConfigPath, g_vKeyCostumization, "AppMail", txtAppMail.Text, False)
             IniWrite(g_vConfigPath, g_vKeyCostumization, "Applogo", txtAppLogo.Text, False)
@@ -368,7 +368,7 @@ Public Class FrmOpzione
 #End Region
 
 #Region "Out"
-    Private Sub BhtnSelectOUT1_Click(sender As Object, e As EventArgs) Handles bhtnSelectOUT1.Click
+    Private Sub BtnSelectOUT1_Click(sender As Object, e As EventArgs) Handles btnSelectOUT1.Click
         Try
             If FBD.ShowDialog = DialogResult.OK Then
                 txtOut01.Text = FBD.SelectedPath
@@ -380,7 +380,7 @@ Public Class FrmOpzione
         End Try
     End Sub
 
-    Private Sub BhtnSelectOUT2_Click(sender As Object, e As EventArgs) Handles bhtnSelectOUT2.Click
+    Private Sub BtnSelectOUT2_Click(sender As Object, e As EventArgs) Handles btnSelectOUT2.Click
         Try
             If FBD.ShowDialog = DialogResult.OK Then
                 txtOut02.Text = FBD.SelectedPath
@@ -391,7 +391,7 @@ Public Class FrmOpzione
             MsgBox(ex.Message, MsgBoxStyle.Critical, ex.InnerException)
         End Try
     End Sub
-    Private Sub BhtnSelectOUT3_Click(sender As Object, e As EventArgs) Handles bhtnSelectOUT3.Click
+    Private Sub BtnSelectOUT3_Click(sender As Object, e As EventArgs) Handles btnSelectOUT3.Click
         Try
             If FBD.ShowDialog = DialogResult.OK Then
                 txtOut03.Text = FBD.SelectedPath
@@ -422,7 +422,7 @@ Public Class FrmOpzione
         g_vOptionsChanged = True
     End Sub
 
-    Private Sub TxtAppSplashcreen_TextChanged(sender As Object, e As EventArgs) Handles txtAppSplashcreen.TextChanged
+    Private Sub TxtAppSplash_TextChanged(sender As Object, e As EventArgs) Handles txtAppSplash.TextChanged
         BtnSaveAndExit.Enabled = True
         g_vOptionsChanged = True
     End Sub
@@ -459,7 +459,7 @@ Public Class FrmOpzione
         End With
 
         If oDLG.ShowDialog = DialogResult.OK Then
-            txtAppSplashcreen.Text = oDLG.FileName
+            txtAppSplash.Text = oDLG.FileName
             ' The global takes the new file at once, before saving, so it keeps it even if the
             ' user answers No on close.
             g_vAppSplash = oDLG.FileName
@@ -515,7 +515,7 @@ Public Class FrmOpzione
             txtAppName.Text = My.Application.Info.AssemblyName
             txtAppVersion.Text = "Ver. " & My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor & "." & My.Application.Info.Version.Revision
             txtAppCopyright.Text = My.Application.Info.Copyright
-            txtAppSplashcreen.Text = ""
+            txtAppSplash.Text = ""
             txtAppLogo.Text = ""
             txtAppWeb.Text = "https://www.example-software.example"
             txtAppMail.Text = "info@example-software.example"
