@@ -487,15 +487,13 @@ Public Class FrmMain
     ''' UI thread, and each Sleep freezes the form.
     ''' </summary>
     Private Sub ConvertSpoolFile(ByVal [file] As FileInfo, ByVal sFiles As String, ByVal sTipo As Integer, ByVal sSpool As Integer)
-        Dim st As FileStream = Nothing
         Dim i As Integer = 0
         Do
             Try
                 ' Opening with FileShare.None fails while the program that is still writing the
                 ' file has it open, and that failure is what drives the retry. The stream is
                 ' closed at once so that CaricaFile can open the file itself.
-                st = [file].Open(FileMode.Open, FileAccess.ReadWrite, FileShare.None)
-                st.Close()
+                [file].Open(FileMode.Open, FileAccess.ReadWrite, FileShare.None).Close()
                 'Caricamento File
                 Dim nFiles As String = Path.GetFileNameWithoutExtension(sFiles)
                 view.CaricaFile(sFiles)
